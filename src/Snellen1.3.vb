@@ -23,7 +23,8 @@ Partial Public Class Snellen1
         Me.image1.Top = 12
     End Sub
 
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+        ChooseView(Me.MenuItem10)
     End Sub
 
     Private Sub AdvButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdvButton1.Click
@@ -60,9 +61,9 @@ Partial Public Class Snellen1
     End Sub
 
     Private Sub AdvButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdvButton2.Click
-        ' Wraps backward: any value below 2 is set to 8 before the decrement, so 1 steps to 7.
+        ' Wraps backward: any value below 2 is set to 10 before the decrement, so 1 steps to 9.
         If (Val(Me.lbl_counter.Text) < 2) Then
-            Me.lbl_counter.Text = "8"
+            Me.lbl_counter.Text = "10"
         End If
         Me.PictureBoxPlus2.Visible = False
         Me.PictureBoxPlus2.Update()
@@ -110,7 +111,7 @@ Partial Public Class Snellen1
     ''' </summary>
     Private Function CreateBitmapFromFile2(ByVal g As Graphics, ByVal FILE_NAMEload As String)
         Try
-            b2 = New Bitmap(FILE_NAMEload)
+            b2 = New Bitmap(FILE_NAMEload.Replace("\"c, Path.DirectorySeparatorChar))
             Return b2
         Catch ex As Exception
             ' Show an error if the file wasn't found.
