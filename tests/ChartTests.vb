@@ -65,4 +65,13 @@ Public Class ChartTests
                 Assert.StartsWith("Unable to show image file", Assert.Single(Met))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersionMessage()
+        Run(
+            Sub()
+                Form.MenuItem9.PerformClick()
+                Assert.Equal("Version 1.4. Contact www.eyechart-support.example for more information", Assert.Single(Met))
+            End Sub)
+    End Sub
 End Class

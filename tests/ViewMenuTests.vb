@@ -70,4 +70,20 @@ Public Class ViewMenuTests
                 Assert.Empty(Met)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub MissingTitleBitmapShowsBothMessagesAndTheFormStaysOpen()
+        Const title As String = "/Program Files/PocketSnellen/TITLE.bmp"
+        IO.File.Move(title, title & ".aside")
+        Try
+            Run(
+                Sub()
+                    Form.MenuItem3.PerformClick()
+                    Assert.Equal({"Cannot find \Program Files\PocketSnellen\TITLE.bmp: System.ArgumentException", "Cannot load file."}, Met)
+                    Assert.True(Form.Visible)
+                End Sub)
+        Finally
+            IO.File.Move(title & ".aside", title)
+        End Try
+    End Sub
 End Class
