@@ -121,8 +121,9 @@ Partial Public Class Snellen1
     End Function
 
     Private Function Addbitmaptopanel(ByVal g As Graphics, ByVal FILE_NAMEload3 As String)
-        ' If the file fails to load, b3 is Nothing and DrawImage throws.
+        ' If the file fails to load, the helper has shown why and nothing is drawn.
         b3 = CreateBitmapFromFile2(g, FILE_NAMEload3)
+        If b3 Is Nothing Then Exit Function
         ' Draws with the graphics field, not g, so that field must be assigned first. The image is
         ' offset 20 pixels up and left.
         graphics.DrawImage(b3, -20, -20)

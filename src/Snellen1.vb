@@ -73,7 +73,7 @@ Partial Public Class Snellen1
     Dim oldY_pictureboxplus As Integer
     Dim currentColorPanel As Panel
     Public COUNT1 As Double
-    Public blackPen As New Pen(System.Drawing.Color.Empty)
+    Public blackPen As New Pen(System.Drawing.Color.Black)
     Public greenpen As New Pen(System.Drawing.Color.ForestGreen)
     Public redpen As New Pen(System.Drawing.Color.Red)
     Public redbrush As New System.Drawing.SolidBrush(System.Drawing.Color.Red)
