@@ -26,7 +26,7 @@ Partial Public Class Snellen1
         ' digit and x3 the digits after the point. For example "1", "2", "5" give 10 + 2 +
         ' Val(".5") = 12.5. Val reads up to the first non-numeric character, so empty or
         ' non-numeric fields count as 0. Three empty fields give w = 0.
-        Dim n2, w1, w2, w3, w4, w5, w6, w7, w10, w11 As Double
+        Dim n2, w1, w2, w3, w4, w5, w6, w7, w8, w9 As Double
 
         ' n2 is the pixel step for the x1/y1 position fields of every row. Letter sizes come from
         ' the w values instead, so changing n2 moves rows without resizing them.
@@ -37,9 +37,9 @@ Partial Public Class Snellen1
         w2 = w2 / 10
 
         'row 9 chart acuity measurements
-        w11 = Val(CStr(row9x2.Text)) * 10 + Val(CStr(row9y2.Text)) + Val(CStr("." + row9x3.Text))
+        w9 = Val(CStr(row9x2.Text)) * 10 + Val(CStr(row9y2.Text)) + Val(CStr("." + row9x3.Text))
         'row 8 chart acuity measurements
-        w10 = Val(CStr(row8x2.Text)) * 10 + Val(CStr(row8y2.Text)) + Val(CStr("." + row8x3.Text))
+        w8 = Val(CStr(row8x2.Text)) * 10 + Val(CStr(row8y2.Text)) + Val(CStr("." + row8x3.Text))
         'row 7 chart acuity measurements
         w7 = Val(CStr(row7x2.Text)) * 10 + Val(CStr(row7y2.Text)) + Val(CStr("." + row7x3.Text))
         'row 6 chart acuity measurements
@@ -571,9 +571,8 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Image = b2
             PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
-            ' Row 8 is sized with w10, which is built from the row8 fields.
-            PictureBoxPlus2.Width = 192 / w10
-            PictureBoxPlus2.Height = 240 / w10
+            PictureBoxPlus2.Width = 192 / w8
+            PictureBoxPlus2.Height = 240 / w8
             PictureBoxPlus2.Visible = True
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Refresh()
@@ -592,8 +591,8 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Image = b2
             PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
             PictureBoxPlus4.Left = PicLeft + 40 : PictureBoxPlus4.Top = PicTop
-            PictureBoxPlus4.Width = 192 / w10
-            PictureBoxPlus4.Height = 240 / w10
+            PictureBoxPlus4.Width = 192 / w8
+            PictureBoxPlus4.Height = 240 / w8
             PictureBoxPlus4.Visible = True
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Refresh()
@@ -612,8 +611,8 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Image = b2
             PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
             PictureBoxPlus6.Left = PicLeft + 80 : PictureBoxPlus6.Top = PicTop
-            PictureBoxPlus6.Width = 192 / w10
-            PictureBoxPlus6.Height = 240 / w10
+            PictureBoxPlus6.Width = 192 / w8
+            PictureBoxPlus6.Height = 240 / w8
             PictureBoxPlus6.Visible = True
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Refresh()
@@ -632,8 +631,8 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Image = b2
             PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
             PictureBoxPlus7.Left = PicLeft + 120 : PictureBoxPlus7.Top = PicTop
-            PictureBoxPlus7.Width = 192 / w10
-            PictureBoxPlus7.Height = 240 / w10
+            PictureBoxPlus7.Width = 192 / w8
+            PictureBoxPlus7.Height = 240 / w8
             PictureBoxPlus7.Visible = True
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Refresh()
@@ -652,8 +651,8 @@ Partial Public Class Snellen1
             PictureBoxPlus8.Image = b2
             PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
             PictureBoxPlus8.Left = PicLeft + 160 : PictureBoxPlus8.Top = PicTop
-            PictureBoxPlus8.Width = 192 / w10
-            PictureBoxPlus8.Height = 240 / w10
+            PictureBoxPlus8.Width = 192 / w8
+            PictureBoxPlus8.Height = 240 / w8
             PictureBoxPlus8.Visible = True
             PictureBoxPlus8.Update()
             PictureBoxPlus8.Refresh()
@@ -679,9 +678,8 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Image = b2
             PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
-            ' Row 9 is sized with w11, which is built from the row9 fields.
-            PictureBoxPlus2.Width = 192 / w11
-            PictureBoxPlus2.Height = 240 / w11
+            PictureBoxPlus2.Width = 192 / w9
+            PictureBoxPlus2.Height = 240 / w9
             PictureBoxPlus2.Visible = True
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Refresh()
@@ -700,8 +698,8 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Image = b2
             PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
             PictureBoxPlus4.Left = PicLeft + 40 : PictureBoxPlus4.Top = PicTop
-            PictureBoxPlus4.Width = 192 / w11
-            PictureBoxPlus4.Height = 240 / w11
+            PictureBoxPlus4.Width = 192 / w9
+            PictureBoxPlus4.Height = 240 / w9
             PictureBoxPlus4.Visible = True
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Refresh()
@@ -720,8 +718,8 @@ Partial Public Class Snellen1
             PictureBoxPlus5.Image = b2
             PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
             PictureBoxPlus5.Left = PicLeft + 80 : PictureBoxPlus5.Top = PicTop
-            PictureBoxPlus5.Width = 192 / w11
-            PictureBoxPlus5.Height = 240 / w11
+            PictureBoxPlus5.Width = 192 / w9
+            PictureBoxPlus5.Height = 240 / w9
             PictureBoxPlus5.Visible = True
             PictureBoxPlus5.Update()
             PictureBoxPlus5.Refresh()
@@ -739,8 +737,8 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Image = b2
             PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
             PictureBoxPlus6.Left = PicLeft + 120 : PictureBoxPlus6.Top = PicTop
-            PictureBoxPlus6.Width = 192 / w11
-            PictureBoxPlus6.Height = 240 / w11
+            PictureBoxPlus6.Width = 192 / w9
+            PictureBoxPlus6.Height = 240 / w9
             PictureBoxPlus6.Visible = True
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Refresh()
@@ -759,8 +757,8 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Image = b2
             PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
             PictureBoxPlus7.Left = PicLeft + 160 : PictureBoxPlus7.Top = PicTop
-            PictureBoxPlus7.Width = 192 / w11
-            PictureBoxPlus7.Height = 240 / w11
+            PictureBoxPlus7.Width = 192 / w9
+            PictureBoxPlus7.Height = 240 / w9
             PictureBoxPlus7.Visible = True
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Refresh()
