@@ -37,23 +37,23 @@ Partial Public Class Snellen1
         w2 = w2 / 10
 
         'row 9 chart acuity measurements
-        w9 = Val(CStr(row9x2.Text)) * 10 + Val(CStr(row9y2.Text)) + Val(CStr("." + row9x3.Text))
+        w9 = Val(row9x2.Text) * 10 + Val(row9y2.Text) + Val("." + row9x3.Text)
         'row 8 chart acuity measurements
-        w8 = Val(CStr(row8x2.Text)) * 10 + Val(CStr(row8y2.Text)) + Val(CStr("." + row8x3.Text))
+        w8 = Val(row8x2.Text) * 10 + Val(row8y2.Text) + Val("." + row8x3.Text)
         'row 7 chart acuity measurements
-        w7 = Val(CStr(row7x2.Text)) * 10 + Val(CStr(row7y2.Text)) + Val(CStr("." + row7x3.Text))
+        w7 = Val(row7x2.Text) * 10 + Val(row7y2.Text) + Val("." + row7x3.Text)
         'row 6 chart acuity measurements
-        w6 = Val(CStr(row6x2.Text)) * 10 + Val(CStr(row6y2.Text)) + Val(CStr("." + row6x3.Text))
+        w6 = Val(row6x2.Text) * 10 + Val(row6y2.Text) + Val("." + row6x3.Text)
         'row 5 chart acuity measurements
-        w5 = Val(CStr(row5x2.Text)) * 10 + Val(CStr(row5y2.Text)) + Val(CStr("." + row5x3.Text))
+        w5 = Val(row5x2.Text) * 10 + Val(row5y2.Text) + Val("." + row5x3.Text)
         'row 4 chart acuity measurements
-        w4 = Val(CStr(row4x2.Text)) * 10 + Val(CStr(row4y2.Text)) + Val(CStr("." + row4x3.Text))
+        w4 = Val(row4x2.Text) * 10 + Val(row4y2.Text) + Val("." + row4x3.Text)
         'row 3 chart acuity measurements
-        w3 = Val(CStr(row3x2.Text)) * 10 + Val(CStr(row3y2.Text)) + Val(CStr("." + row3x3.Text))
+        w3 = Val(row3x2.Text) * 10 + Val(row3y2.Text) + Val("." + row3x3.Text)
         'row 2 chart acuity measurements
-        w2 = Val(CStr(row2x2.Text)) * 10 + Val(CStr(row2y2.Text)) + Val(CStr("." + row2x3.Text))
+        w2 = Val(row2x2.Text) * 10 + Val(row2y2.Text) + Val("." + row2x3.Text)
         'row 1 chart acuity measurements
-        w1 = Val(CStr(row1x2.Text)) * 10 + Val(CStr(row1y2.Text)) + Val(CStr("." + row1x3.Text))
+        w1 = Val(row1x2.Text) * 10 + Val(row1y2.Text) + Val("." + row1x3.Text)
 
         ' Each counter value has its own If, not ElseIf. Val returns one number, so at most one
         ' block runs. An empty label reads as 0 and shows the title image. Fractions such as 1.5,
@@ -116,7 +116,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Image = b2
             ' The row origin is the row's x1/y1 calibration value times n2. For example, row1x1 =
             ' "3" puts the letter at Left 48, and "2.5" puts it at 40.
-            PicLeft = n2 * Val(CStr(row1x1.Text)) : PicTop = n2 * Val(CStr(row1y1.Text))
+            PicLeft = n2 * Val(row1x1.Text) : PicTop = n2 * Val(row1y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             ' A letter's size is the 192 x 240 base divided by the row's w value, which keeps the
             ' 4:5 ratio of the bitmaps. Assigning to an Integer rounds to nearest, with halves
@@ -150,7 +150,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
             ' Row 2 shows a single letter, so only PictureBoxPlus2 is set.
-            PicLeft = n2 * Val(CStr(row2x1.Text)) : PicTop = n2 * Val(CStr(row2y1.Text))
+            PicLeft = n2 * Val(row2x1.Text) : PicTop = n2 * Val(row2y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PicWidth = 192 / w2
             PictureBoxPlus2.Width = PicWidth
@@ -177,7 +177,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row3x1.Text)) : PicTop = n2 * Val(CStr(row3y1.Text))
+            PicLeft = n2 * Val(row3x1.Text) : PicTop = n2 * Val(row3y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w3
             PictureBoxPlus2.Height = 240 / w3
@@ -200,7 +200,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row3x1.Text)) : PicTop = n2 * Val(CStr(row3y1.Text))
+            PicLeft = n2 * Val(row3x1.Text) : PicTop = n2 * Val(row3y1.Text)
             ' Letters after the first are placed at fixed pixel offsets from the row origin. These
             ' offsets are not scaled by n2 or by w, so recalibrating a row's size changes letter
             ' width but not spacing. Row 3 puts its second letter 100 pixels to the right.
@@ -228,7 +228,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row4x1.Text)) : PicTop = n2 * Val(CStr(row4y1.Text))
+            PicLeft = n2 * Val(row4x1.Text) : PicTop = n2 * Val(row4y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w4
             PictureBoxPlus2.Height = 240 / w4
@@ -248,7 +248,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row4x1.Text)) : PicTop = n2 * Val(CStr(row4y1.Text))
+            PicLeft = n2 * Val(row4x1.Text) : PicTop = n2 * Val(row4y1.Text)
             PictureBoxPlus4.Left = PicLeft + 80 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w4
             PictureBoxPlus4.Height = 240 / w4
@@ -274,7 +274,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row5x1.Text)) : PicTop = n2 * Val(CStr(row5y1.Text))
+            PicLeft = n2 * Val(row5x1.Text) : PicTop = n2 * Val(row5y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w5
             PictureBoxPlus2.Height = 240 / w5
@@ -294,7 +294,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row5x1.Text)) : PicTop = n2 * Val(CStr(row5y1.Text))
+            PicLeft = n2 * Val(row5x1.Text) : PicTop = n2 * Val(row5y1.Text)
             ' Row 5 uses PictureBoxPlus2, 4, 6 and 8, at offsets 0, 55, 115 and 175.
             PictureBoxPlus4.Left = PicLeft + 55 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w5
@@ -315,7 +315,7 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Invalidate()
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Image = b2
-            PicLeft = n2 * Val(CStr(row5x1.Text)) : PicTop = n2 * Val(CStr(row5y1.Text))
+            PicLeft = n2 * Val(row5x1.Text) : PicTop = n2 * Val(row5y1.Text)
             PictureBoxPlus6.Left = PicLeft + 115 : PictureBoxPlus6.Top = PicTop
             PictureBoxPlus6.Width = 192 / w5
             PictureBoxPlus6.Height = 240 / w5
@@ -334,7 +334,7 @@ Partial Public Class Snellen1
             PictureBoxPlus8.Invalidate()
             PictureBoxPlus8.Update()
             PictureBoxPlus8.Image = b2
-            PicLeft = n2 * Val(CStr(row5x1.Text)) : PicTop = n2 * Val(CStr(row5y1.Text))
+            PicLeft = n2 * Val(row5x1.Text) : PicTop = n2 * Val(row5y1.Text)
             PictureBoxPlus8.Left = PicLeft + 175 : PictureBoxPlus8.Top = PicTop
             PictureBoxPlus8.Width = 192 / w5
             PictureBoxPlus8.Height = 240 / w5
@@ -359,7 +359,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row6x1.Text)) : PicTop = n2 * Val(CStr(row6y1.Text))
+            PicLeft = n2 * Val(row6x1.Text) : PicTop = n2 * Val(row6y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w6
             PictureBoxPlus2.Height = 240 / w6
@@ -379,7 +379,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row6x1.Text)) : PicTop = n2 * Val(CStr(row6y1.Text))
+            PicLeft = n2 * Val(row6x1.Text) : PicTop = n2 * Val(row6y1.Text)
             ' Row 6 uses PictureBoxPlus2, 4, 5, 6 and 7, at offsets 0, 50, 105, 160 and 240.
             PictureBoxPlus4.Left = PicLeft + 50 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w6
@@ -399,7 +399,7 @@ Partial Public Class Snellen1
             PictureBoxPlus5.Invalidate()
             PictureBoxPlus5.Update()
             PictureBoxPlus5.Image = b2
-            PicLeft = n2 * Val(CStr(row6x1.Text)) : PicTop = n2 * Val(CStr(row6y1.Text))
+            PicLeft = n2 * Val(row6x1.Text) : PicTop = n2 * Val(row6y1.Text)
             PictureBoxPlus5.Left = PicLeft + 105 : PictureBoxPlus5.Top = PicTop
             PictureBoxPlus5.Width = 192 / w6
             PictureBoxPlus5.Height = 240 / w6
@@ -419,7 +419,7 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Invalidate()
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Image = b2
-            PicLeft = n2 * Val(CStr(row6x1.Text)) : PicTop = n2 * Val(CStr(row6y1.Text))
+            PicLeft = n2 * Val(row6x1.Text) : PicTop = n2 * Val(row6y1.Text)
             PictureBoxPlus6.Left = PicLeft + 160 : PictureBoxPlus6.Top = PicTop
             PictureBoxPlus6.Width = 192 / w6
             PictureBoxPlus6.Height = 240 / w6
@@ -439,7 +439,7 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Invalidate()
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Image = b2
-            PicLeft = n2 * Val(CStr(row6x1.Text)) : PicTop = n2 * Val(CStr(row6y1.Text))
+            PicLeft = n2 * Val(row6x1.Text) : PicTop = n2 * Val(row6y1.Text)
             PictureBoxPlus7.Left = PicLeft + 240 : PictureBoxPlus7.Top = PicTop
             PictureBoxPlus7.Width = 192 / w6
             PictureBoxPlus7.Height = 240 / w6
@@ -464,7 +464,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row7x1.Text)) : PicTop = n2 * Val(CStr(row7y1.Text))
+            PicLeft = n2 * Val(row7x1.Text) : PicTop = n2 * Val(row7y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w7
             PictureBoxPlus2.Height = 240 / w7
@@ -484,7 +484,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row7x1.Text)) : PicTop = n2 * Val(CStr(row7y1.Text))
+            PicLeft = n2 * Val(row7x1.Text) : PicTop = n2 * Val(row7y1.Text)
             ' Rows 7 to 9 space their five letters 40 pixels apart, starting at the row origin.
             PictureBoxPlus4.Left = PicLeft + 40 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w7
@@ -505,7 +505,7 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Invalidate()
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Image = b2
-            PicLeft = n2 * Val(CStr(row7x1.Text)) : PicTop = n2 * Val(CStr(row7y1.Text))
+            PicLeft = n2 * Val(row7x1.Text) : PicTop = n2 * Val(row7y1.Text)
             PictureBoxPlus6.Left = PicLeft + 80 : PictureBoxPlus6.Top = PicTop
             PictureBoxPlus6.Width = 192 / w7
             PictureBoxPlus6.Height = 240 / w7
@@ -524,7 +524,7 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Invalidate()
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Image = b2
-            PicLeft = n2 * Val(CStr(row7x1.Text)) : PicTop = n2 * Val(CStr(row7y1.Text))
+            PicLeft = n2 * Val(row7x1.Text) : PicTop = n2 * Val(row7y1.Text)
             PictureBoxPlus7.Left = PicLeft + 120 : PictureBoxPlus7.Top = PicTop
             PictureBoxPlus7.Width = 192 / w7
             PictureBoxPlus7.Height = 240 / w7
@@ -544,7 +544,7 @@ Partial Public Class Snellen1
             PictureBoxPlus8.Invalidate()
             PictureBoxPlus8.Update()
             PictureBoxPlus8.Image = b2
-            PicLeft = n2 * Val(CStr(row7x1.Text)) : PicTop = n2 * Val(CStr(row7y1.Text))
+            PicLeft = n2 * Val(row7x1.Text) : PicTop = n2 * Val(row7y1.Text)
             PictureBoxPlus8.Left = PicLeft + 160 : PictureBoxPlus8.Top = PicTop
             PictureBoxPlus8.Width = 192 / w7
             PictureBoxPlus8.Height = 240 / w7
@@ -569,7 +569,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
+            PicLeft = n2 * Val(row8x1.Text) : PicTop = n2 * Val(row8y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w8
             PictureBoxPlus2.Height = 240 / w8
@@ -589,7 +589,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
+            PicLeft = n2 * Val(row8x1.Text) : PicTop = n2 * Val(row8y1.Text)
             PictureBoxPlus4.Left = PicLeft + 40 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w8
             PictureBoxPlus4.Height = 240 / w8
@@ -609,7 +609,7 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Invalidate()
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Image = b2
-            PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
+            PicLeft = n2 * Val(row8x1.Text) : PicTop = n2 * Val(row8y1.Text)
             PictureBoxPlus6.Left = PicLeft + 80 : PictureBoxPlus6.Top = PicTop
             PictureBoxPlus6.Width = 192 / w8
             PictureBoxPlus6.Height = 240 / w8
@@ -629,7 +629,7 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Invalidate()
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Image = b2
-            PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
+            PicLeft = n2 * Val(row8x1.Text) : PicTop = n2 * Val(row8y1.Text)
             PictureBoxPlus7.Left = PicLeft + 120 : PictureBoxPlus7.Top = PicTop
             PictureBoxPlus7.Width = 192 / w8
             PictureBoxPlus7.Height = 240 / w8
@@ -649,7 +649,7 @@ Partial Public Class Snellen1
             PictureBoxPlus8.Invalidate()
             PictureBoxPlus8.Update()
             PictureBoxPlus8.Image = b2
-            PicLeft = n2 * Val(CStr(row8x1.Text)) : PicTop = n2 * Val(CStr(row8y1.Text))
+            PicLeft = n2 * Val(row8x1.Text) : PicTop = n2 * Val(row8y1.Text)
             PictureBoxPlus8.Left = PicLeft + 160 : PictureBoxPlus8.Top = PicTop
             PictureBoxPlus8.Width = 192 / w8
             PictureBoxPlus8.Height = 240 / w8
@@ -676,7 +676,7 @@ Partial Public Class Snellen1
             PictureBoxPlus2.Invalidate()
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Image = b2
-            PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
+            PicLeft = n2 * Val(row9x1.Text) : PicTop = n2 * Val(row9y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
             PictureBoxPlus2.Width = 192 / w9
             PictureBoxPlus2.Height = 240 / w9
@@ -696,7 +696,7 @@ Partial Public Class Snellen1
             PictureBoxPlus4.Invalidate()
             PictureBoxPlus4.Update()
             PictureBoxPlus4.Image = b2
-            PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
+            PicLeft = n2 * Val(row9x1.Text) : PicTop = n2 * Val(row9y1.Text)
             PictureBoxPlus4.Left = PicLeft + 40 : PictureBoxPlus4.Top = PicTop
             PictureBoxPlus4.Width = 192 / w9
             PictureBoxPlus4.Height = 240 / w9
@@ -716,7 +716,7 @@ Partial Public Class Snellen1
             PictureBoxPlus5.Invalidate()
             PictureBoxPlus5.Update()
             PictureBoxPlus5.Image = b2
-            PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
+            PicLeft = n2 * Val(row9x1.Text) : PicTop = n2 * Val(row9y1.Text)
             PictureBoxPlus5.Left = PicLeft + 80 : PictureBoxPlus5.Top = PicTop
             PictureBoxPlus5.Width = 192 / w9
             PictureBoxPlus5.Height = 240 / w9
@@ -735,7 +735,7 @@ Partial Public Class Snellen1
             PictureBoxPlus6.Invalidate()
             PictureBoxPlus6.Update()
             PictureBoxPlus6.Image = b2
-            PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
+            PicLeft = n2 * Val(row9x1.Text) : PicTop = n2 * Val(row9y1.Text)
             PictureBoxPlus6.Left = PicLeft + 120 : PictureBoxPlus6.Top = PicTop
             PictureBoxPlus6.Width = 192 / w9
             PictureBoxPlus6.Height = 240 / w9
@@ -755,7 +755,7 @@ Partial Public Class Snellen1
             PictureBoxPlus7.Invalidate()
             PictureBoxPlus7.Update()
             PictureBoxPlus7.Image = b2
-            PicLeft = n2 * Val(CStr(row9x1.Text)) : PicTop = n2 * Val(CStr(row9y1.Text))
+            PicLeft = n2 * Val(row9x1.Text) : PicTop = n2 * Val(row9y1.Text)
             PictureBoxPlus7.Left = PicLeft + 160 : PictureBoxPlus7.Top = PicTop
             PictureBoxPlus7.Width = 192 / w9
             PictureBoxPlus7.Height = 240 / w9

@@ -40,8 +40,8 @@ Partial Public Class Snellen1
     Dim b As Bitmap = Nothing
     ''' <summary>
     ''' These are absolute paths on the device. The bitmaps must be installed in \Program
-    ''' Files\PocketSnellen for the loads to succeed. The values are Object, so every use as a path
-    ''' needs a String conversion.
+    ''' Files\PocketSnellen for the loads to succeed. The values are Object, and every use as a path
+    ''' converts them to String.
     ''' </summary>
     Public FILE_NAMEload As Object = "\Program Files\PocketSnellen\T.bmp"
 
@@ -128,10 +128,9 @@ Partial Public Class Snellen1
         ' that call.
         Dim a As Graphics
         Dim c As New OpenFileDialog
-        ' The Graphics variable a is never assigned, so the call receives Nothing for it. The path
-        ' is stored as Object and needs CStr to be passed as a String. This loads the file named
-        ' by FILE_NAMEload3 into b2, the field that PictureBoxPlus2 then shows.
-        b2 = CreateBitmapFromFile2(a, CStr(FILE_NAMEload3))
+        ' The Graphics variable a is never assigned, so the call receives Nothing for it. This
+        ' loads the file named by FILE_NAMEload3 into b2, the field that PictureBoxPlus2 then shows.
+        b2 = CreateBitmapFromFile2(a, FILE_NAMEload3)
         ' A failed load only shows a message. The constructor goes on, so PictureBoxPlus2.Image is
         ' set to Nothing and the form still opens.
         If b2 Is Nothing Then
