@@ -20,8 +20,7 @@ Partial Public Class Snellen1
         ' overflows when stored in an Integer or a Width.
         On Error GoTo error_handler
 
-        Dim s4 As String
-        Dim PicLeft, PicTop, PicWidth, PicHeight As Integer
+        Dim PicLeft, PicTop As Integer
         ' Each w value is built from three text boxes per row: x2 is the tens digit, y2 the units
         ' digit and x3 the digits after the point. For example "1", "2", "5" give 10 + 2 +
         ' Val(".5") = 12.5. Val reads up to the first non-numeric character, so empty or
@@ -31,10 +30,6 @@ Partial Public Class Snellen1
         ' n2 is the pixel step for the x1/y1 position fields of every row. Letter sizes come from
         ' the w values instead, so changing n2 moves rows without resizing them.
         n2 = 16
-        w2 = 3
-        s4 = row1x2.Text + row1y2.Text + row1x3.Text
-        w2 = Val(s4)
-        w2 = w2 / 10
 
         'row 9 chart acuity measurements
         w9 = Val(row9x2.Text) * 10 + Val(row9y2.Text) + Val("." + row9x3.Text)
@@ -68,7 +63,6 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\TITLE.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             ' A missing bitmap only shows a message. Execution continues, and the box is given
             ' Nothing as its image.
@@ -106,7 +100,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -122,10 +115,8 @@ Partial Public Class Snellen1
             ' 4:5 ratio of the bitmaps. Assigning to an Integer rounds to nearest, with halves
             ' going to the even neighbour. For example, w = 2.5 gives a width of 76.8, stored as
             ' 77, and a height of 96. A larger w gives a smaller letter.
-            PicWidth = 192 / w1
-            PictureBoxPlus2.Width = PicWidth
-            PicHeight = 240 / w1
-            PictureBoxPlus2.Height = PicHeight
+            PictureBoxPlus2.Width = 192 / w1
+            PictureBoxPlus2.Height = 240 / w1
             PictureBoxPlus2.Visible = True
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Refresh()
@@ -141,7 +132,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -152,10 +142,8 @@ Partial Public Class Snellen1
             ' Row 2 shows a single letter, so only PictureBoxPlus2 is set.
             PicLeft = n2 * Val(row2x1.Text) : PicTop = n2 * Val(row2y1.Text)
             PictureBoxPlus2.Left = PicLeft : PictureBoxPlus2.Top = PicTop
-            PicWidth = 192 / w2
-            PictureBoxPlus2.Width = PicWidth
-            PicHeight = 240 / w2
-            PictureBoxPlus2.Height = PicHeight
+            PictureBoxPlus2.Width = 192 / w2
+            PictureBoxPlus2.Height = 240 / w2
             PictureBoxPlus2.Visible = True
             PictureBoxPlus2.Update()
             PictureBoxPlus2.Refresh()
@@ -169,7 +157,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -220,7 +207,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -266,7 +252,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -351,7 +336,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -456,7 +440,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -561,7 +544,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
@@ -668,7 +650,6 @@ Partial Public Class Snellen1
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
             Dim gr As Graphics
-            Dim openDlg As New OpenFileDialog
             b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")

@@ -127,7 +127,6 @@ Partial Public Class Snellen1
         ' Everything below uses controls created by InitializeComponent, so it must stay after
         ' that call.
         Dim a As Graphics
-        Dim c As New OpenFileDialog
         ' The Graphics variable a is never assigned, so the call receives Nothing for it. This
         ' loads the file named by FILE_NAMEload3 into b2, the field that PictureBoxPlus2 then shows.
         b2 = CreateBitmapFromFile2(a, FILE_NAMEload3)
