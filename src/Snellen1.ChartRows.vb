@@ -62,8 +62,7 @@ Partial Public Class Snellen1
             If MenuItem3.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\TITLE.bmp"
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\TITLE.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             ' A missing bitmap only shows a message. Execution continues, and the box is given
             ' Nothing as its image.
             If b2 Is Nothing Then
@@ -99,8 +98,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -131,8 +129,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -156,8 +153,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -180,7 +176,7 @@ Partial Public Class Snellen1
             ' The same path variable and b2 are reused for each letter of the row. The box
             ' assigned earlier still holds its own reference to the previous bitmap through its
             ' Image property.
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -206,8 +202,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -227,7 +222,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -251,8 +246,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -272,7 +266,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -293,7 +287,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -312,7 +306,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -335,8 +329,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -356,7 +349,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -376,7 +369,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -396,7 +389,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -416,7 +409,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -439,8 +432,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -460,7 +452,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -481,7 +473,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -500,7 +492,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -520,7 +512,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -543,8 +535,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -564,7 +555,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -584,7 +575,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -604,7 +595,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -624,7 +615,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_right.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -649,8 +640,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_up.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_up.bmp"
 
-            Dim gr As Graphics
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -670,7 +660,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -690,7 +680,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_right.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -709,7 +699,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_left.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_left.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If
@@ -729,7 +719,7 @@ Partial Public Class Snellen1
             If mnu_LC.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\c_down.bmp"
             If mnu_TE.Checked = True Then FILE_NAMEload3 = "\Program Files\PocketSnellen\E_down.bmp"
 
-            b2 = CreateBitmapFromFile2(gr, FILE_NAMEload3)
+            b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
             If b2 Is Nothing Then
                 MessageBox.Show("Cannot load file.")
             End If

@@ -126,10 +126,9 @@ Partial Public Class Snellen1
 
         ' Everything below uses controls created by InitializeComponent, so it must stay after
         ' that call.
-        Dim a As Graphics
-        ' The Graphics variable a is never assigned, so the call receives Nothing for it. This
-        ' loads the file named by FILE_NAMEload3 into b2, the field that PictureBoxPlus2 then shows.
-        b2 = CreateBitmapFromFile2(a, FILE_NAMEload3)
+        ' This loads the file named by FILE_NAMEload3 into b2, the field that PictureBoxPlus2 then
+        ' shows.
+        b2 = CreateBitmapFromFile2(Nothing, FILE_NAMEload3)
         ' A failed load only shows a message. The constructor goes on, so PictureBoxPlus2.Image is
         ' set to Nothing and the form still opens.
         If b2 Is Nothing Then
