@@ -43,7 +43,7 @@ Partial Public Class Snellen1
     Friend WithEvents row2x2 As System.Windows.Forms.TextBox
     Friend WithEvents row1y2 As System.Windows.Forms.TextBox
     Friend WithEvents row1x2 As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_coords As System.Windows.Forms.Label
+    Friend WithEvents lbl_version As System.Windows.Forms.Label
     Friend WithEvents PictureBoxPlus4 As HoodCanalSystems.PictureBoxPlus
     Friend WithEvents PictureBoxPlus5 As HoodCanalSystems.PictureBoxPlus
     Friend WithEvents PictureBoxPlus6 As HoodCanalSystems.PictureBoxPlus

@@ -98,7 +98,7 @@ Partial Public Class Snellen1
         Me.AdvLabel2 = New System.Windows.Forms.Label
         Me.row1y1 = New System.Windows.Forms.TextBox
         Me.row1x1 = New System.Windows.Forms.TextBox
-        Me.lbl_coords = New System.Windows.Forms.Label
+        Me.lbl_version = New System.Windows.Forms.Label
         Me.PictureBoxPlus4 = New HoodCanalSystems.PictureBoxPlus
         Me.PictureBoxPlus5 = New HoodCanalSystems.PictureBoxPlus
         Me.PictureBoxPlus6 = New HoodCanalSystems.PictureBoxPlus
@@ -421,12 +421,12 @@ Partial Public Class Snellen1
         Me.row1y1.Size = New System.Drawing.Size(24, 21)
         Me.row1x1.Location = New System.Drawing.Point(56, 24)
         Me.row1x1.Size = New System.Drawing.Size(24, 21)
-        Me.lbl_coords.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
-        Me.lbl_coords.ForeColor = System.Drawing.Color.IndianRed
-        Me.lbl_coords.Location = New System.Drawing.Point(56, 256)
-        Me.lbl_coords.Size = New System.Drawing.Size(136, 14)
-        Me.lbl_coords.Text = "version 1.4"
-        Me.lbl_coords.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lbl_version.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
+        Me.lbl_version.ForeColor = System.Drawing.Color.IndianRed
+        Me.lbl_version.Location = New System.Drawing.Point(56, 256)
+        Me.lbl_version.Size = New System.Drawing.Size(136, 14)
+        Me.lbl_version.Text = "version 1.4"
+        Me.lbl_version.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.PictureBoxPlus4.Image = CType(resources.GetObject("PictureBoxPlus4.Image"), System.Drawing.Image)
         Me.PictureBoxPlus4.Location = New System.Drawing.Point(560, 48)
         Me.PictureBoxPlus4.Size = New System.Drawing.Size(40, 32)
@@ -580,7 +580,7 @@ Partial Public Class Snellen1
         Me.Controls.Add(Me.lbl_counter)
         Me.Controls.Add(Me.image1)
         Me.Controls.Add(Me.PictureBoxPlus2)
-        Me.Controls.Add(Me.lbl_coords)
+        Me.Controls.Add(Me.lbl_version)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Menu = Me.MainMenu1
         Me.Text = "PocketVision 06"
